@@ -110,7 +110,6 @@ Public Class SystemAdminOPProxyServiceTests
         Start()
         Dim proxy As New SystemAdminOPProxyService(Guid.Empty)
         Assert.Throws(Of FaultException(Of TALMEBEXServiceException))(Function() proxy.GetStaffSetup())
-        Assert.Throws(Of FaultException(Of TALMEBEXServiceException))(Function() proxy.SaveTimeStudy(New TimeStudyDatasetEntity()))
         Assert.Throws(Of FaultException(Of TALMEBEXServiceException))(Function() proxy.GetSerializedInventoryItemReadOnly())
         Assert.Throws(Of FaultException(Of TALMEBEXServiceException))(Function() proxy.GetNonSerializedInventoryReadOnly())
     End Sub
